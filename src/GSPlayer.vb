@@ -221,7 +221,9 @@ Public Class GSPlayer
             Labversion.Text = demo_type
             Labnet.Text = mod1
             labhldemo.Text = demo_version
-            demo_map = LTrim(RTrim(demo_map))
+            ' The map name ends at its first NUL. Mono's labels keep NULs, so it is cut here and
+            ' not only by reading labmap.Text back.
+            demo_map = LTrim(RTrim(Split(demo_map, Chr(0))(0)))
             labmap.Text = demo_map
             demo_map = labmap.Text
             Labmod.Text = cs_version
