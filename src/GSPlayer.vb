@@ -296,7 +296,8 @@ Public Class GSPlayer
     ''' <summary>
     ''' Example: fg "C:\Games\HL\hl.exe" gives gamedir "C:\Games\HL\" and j "C:\Games\HL\cstrike\".
     ''' The replay then goes to "C:\Games\HL\cstrike\gs_csdemo.dem", the fixed name the launch
-    ''' command refers to.
+    ''' command refers to. fg is cut at the system's separator, so under Mono "/games/hl.exe" gives
+    ''' "/games/", and the "cstrike\" parts resolve under MONO_IOMAP=all.
     ''' </summary>
     Private Sub btnplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnplay.Click
         ' The path is read from TextBox2, so a typed or dropped path is used, not only one picked
@@ -304,7 +305,7 @@ Public Class GSPlayer
         fs = TextBox2.Text
         If File.Exists(fg) Then
             Dim i As Integer, j As String
-            i = InStrRev(fg, "\")
+            i = InStrRev(fg, Path.DirectorySeparatorChar)
             gamedir = Mid(fg, 1, i)
             j = gamedir & "cstrike\"
             gamedir = gamedir & "cstrike\gs_csdemo.dem"
