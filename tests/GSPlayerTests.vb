@@ -50,7 +50,7 @@ Public Class GSPlayerTests
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f Is form OrElse Not f.Visible OrElse f.AcceptButton Is Nothing Then Continue For
             Dim message As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            seen.Add(If(message Is Nothing, f.GetType().Name, CStr(message?.GetValue(f))))
+            seen.Add(If(message Is Nothing, f.GetType().Name, CStr(message.GetValue(f))))
             f.AcceptButton.PerformClick()
         Next
     End Sub

@@ -9,7 +9,7 @@ Module hl
         Dim line As String = String.Join(" ", args)
         Dim i As Integer = Array.FindIndex(args, Function(a) a = "+viewdemo" OrElse a = "+playdemo")
         If i >= 0 AndAlso i + 1 < args.Length Then
-            Dim demo As String = Path.Combine(Path.Combine(home, "cstrike"), args(i + 1))
+            Dim demo As String = Path.Combine(home, "cstrike", args(i + 1))
             If File.Exists(demo) Then
                 Dim head(5) As Byte
                 Using s As FileStream = File.OpenRead(demo)
