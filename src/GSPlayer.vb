@@ -134,11 +134,11 @@ Public Class GSPlayer
 
     ''' <summary>
     ''' Reads fixed byte ranges of the replay: 0-5 signature, 16-40 map, 276-282 into Labmod,
-    ''' 1022-1025 compared with "HLTV", 1051-1052 into Labnet. Reads assume the file holds at least
-    ''' 1053 bytes. If fs does not exist, nothing on the form changes.
+    ''' 1022-1025 compared with "HLTV", 1051-1052 into Labnet. Bytes past the end of a shorter file
+    ''' are left out. If fs does not exist, nothing on the form changes.
     ''' </summary>
     Private Function showinfo()
-        Dim aInt As Byte
+        Dim aInt As Integer
         Dim cs_version As String
         Dim filess As FileStream
         Dim demo_type As String
@@ -158,7 +158,7 @@ Public Class GSPlayer
                 aInt = filess.ReadByte
                 ' Chr maps each byte to one character, so the six bytes compare directly with
                 ' "HLDEMO".
-                demo_version = demo_version & Chr(aInt)
+                If aInt >= 0 Then demo_version = demo_version & Chr(aInt)
                 cont = cont + 1
             Loop Until cont > 5
             ' Only files starting with "HLDEMO" enable Play; anything else shows "NONE" and
@@ -168,28 +168,28 @@ Public Class GSPlayer
                 Do
                     filess.Seek(cont, SeekOrigin.Begin)
                     aInt = filess.ReadByte
-                    demo_map = demo_map & Chr(aInt)
+                    If aInt >= 0 Then demo_map = demo_map & Chr(aInt)
                     cont = cont + 1
                 Loop Until cont > 40
                 cont = 276
                 Do
                     filess.Seek(cont, SeekOrigin.Begin)
                     aInt = filess.ReadByte
-                    cs_version = cs_version & Chr(aInt)
+                    If aInt >= 0 Then cs_version = cs_version & Chr(aInt)
                     cont = cont + 1
                 Loop Until cont > 282
                 cont = 1022
                 Do
                     filess.Seek(cont, SeekOrigin.Begin)
                     aInt = filess.ReadByte
-                    net = net & Chr(aInt)
+                    If aInt >= 0 Then net = net & Chr(aInt)
                     cont = cont + 1
                 Loop Until cont > 1025
                 cont = 1051
                 Do
                     filess.Seek(cont, SeekOrigin.Begin)
                     aInt = filess.ReadByte
-                    mod1 = mod1 & Chr(aInt)
+                    If aInt >= 0 Then mod1 = mod1 & Chr(aInt)
                     cont = cont + 1
                 Loop Until cont > 1052
                 ' Closing the reader also closes filess, releasing the file before it can be

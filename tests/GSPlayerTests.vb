@@ -60,13 +60,14 @@ Public Class GSPlayerTests
     End Sub
 
     ''' <summary>A replay header: signature, map (NUL-padded as the game writes it), mod, HLTV mark and network version.</summary>
-    Private Function Replay(ByVal name As String, ByVal map As String, ByVal net As String, Optional ByVal signature As String = "HLDEMO") As String
+    Private Function Replay(ByVal name As String, ByVal map As String, ByVal net As String, Optional ByVal signature As String = "HLDEMO", Optional ByVal size As Integer = 1100) As String
         Dim data(1099) As Byte
         Text.Encoding.ASCII.GetBytes(signature).CopyTo(data, 0)
         Text.Encoding.ASCII.GetBytes(map).CopyTo(data, 16)
         Text.Encoding.ASCII.GetBytes("cstrike").CopyTo(data, 276)
         Text.Encoding.ASCII.GetBytes(net).CopyTo(data, 1022)
         Text.Encoding.ASCII.GetBytes("47").CopyTo(data, 1051)
+        ReDim Preserve data(size - 1)
         Dim demo As String = Path.Combine(dir, name)
         File.WriteAllBytes(demo, data)
         Return demo
@@ -125,6 +126,10 @@ Public Class GSPlayerTests
         Assert.Equal({"HLDEMO", "de_dust2", "cstrike", "第一人称", "46", "5"}, Fields())
         Assert.True(form.btnplay.Enabled)
         Assert.Same(form.Panel14.BackgroundImage, form.Pic.Image)
+        form.OpenFile1.FileName = Replay("short.dem", "de_nuke", "HLTV", size:=300)
+        form.Button2.PerformClick()
+        Assert.Equal({"HLDEMO", "de_nuke", "cstrike", "第一人称", "46", "5"}, Fields())
+        Assert.Same(form.Panel17.BackgroundImage, form.Pic.Image)
     End Sub
 
     <Fact>
