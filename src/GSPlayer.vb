@@ -93,7 +93,7 @@ Public Class GSPlayer
     End Sub
 
     Private Sub Form1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragEnter
-        If e.Data.GetDataPresent(DataFormats.Html) Then
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy
         Else
             e.Effect = DragDropEffects.None
@@ -101,7 +101,7 @@ Public Class GSPlayer
     End Sub
 
     Private Sub Form1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragDrop
-        TextBox2.Text = e.Data.GetData(DataFormats.Html).ToString
+        TextBox2.Text = e.Data.GetData(DataFormats.FileDrop)(0)
     End Sub
 
     ''' <summary>

@@ -148,17 +148,17 @@ Public Class GSPlayerTests
     End Sub
 
     <Fact>
-    Public Sub DroppingHtmlPutsItIntoTheReplayPath()
+    Public Sub DroppingAFilePutsItIntoTheReplayPath()
         Seed("true", "/games/hl.exe")
         Open()
-        Dim html As New DragEventArgs(New DataObject(DataFormats.Html, "<a href=""x.dem"">x</a>"), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+        Dim files As New DragEventArgs(New DataObject(DataFormats.FileDrop, {"/demos/x.dem"}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
         Dim plain As New DragEventArgs(New DataObject(DataFormats.Text, "x.dem"), 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy)
-        Raise(form, "OnDragEnter", html)
+        Raise(form, "OnDragEnter", files)
         Raise(form, "OnDragEnter", plain)
-        Assert.Equal(DragDropEffects.Copy, html.Effect)
+        Assert.Equal(DragDropEffects.Copy, files.Effect)
         Assert.Equal(DragDropEffects.None, plain.Effect)
-        Raise(form, "OnDragDrop", html)
-        Assert.Equal("<a href=""x.dem"">x</a>", form.TextBox2.Text)
+        Raise(form, "OnDragDrop", files)
+        Assert.Equal("/demos/x.dem", form.TextBox2.Text)
     End Sub
 
     <Fact>
