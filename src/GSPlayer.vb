@@ -110,7 +110,7 @@ Public Class GSPlayer
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         OpenFile1.DefaultExt = "dem"
         OpenFile1.Filter = "DEMO录像文件(*.dem)|*.dem|All Files (*.*)|*.*"
-        OpenFile1.ShowDialog()
+        If OpenFile1.ShowDialog() <> DialogResult.OK Then Exit Sub
         fs = OpenFile1.FileName
         TextBox2.Text = fs
         showinfo()
@@ -123,13 +123,14 @@ Public Class GSPlayer
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         OpenFile1.DefaultExt = "exe"
         OpenFile1.Filter = "程序文件(hl.exe/cstrike.exe)(*.exe)|*.exe"
-        OpenFile1.ShowDialog()
+        If OpenFile1.ShowDialog() <> DialogResult.OK Then Exit Sub
         fg = OpenFile1.FileName
         TextBox1.Text = fg
         Dim MyRegistry As RegistryKey
         MyRegistry = Registry.ClassesRoot.CreateSubKey("gscsdemoplayer\game")
         MyRegistry = Registry.ClassesRoot.OpenSubKey("gscsdemoplayer\game", True)
         MyRegistry.SetValue("dir", fg)
+        MyRegistry.Close()
     End Sub
 
     ''' <summary>

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Drives GSPlayer as the program creates it, with its settings in a test registry folder, replays
 ''' made here and the stand-in game from stubs/hl. Message boxes and file dialogs are answered by a
-''' timer that presses their accept button and notes what they were.
+''' timer that presses their accept button, or their cancel button when told, and notes what they were.
 ''' </summary>
 Public Class GSPlayerTests
     Implements IDisposable
@@ -10,6 +10,7 @@ Public Class GSPlayerTests
     Private ReadOnly dir As String = Path.Combine(work, Guid.NewGuid().ToString("N"))
     Private ReadOnly seen As New List(Of String)
     Private WithEvents answer As New Timer With {.Interval = 100}
+    Private cancel As Boolean
     Private form As GSPlayer
 
     Shared Sub New()
@@ -51,7 +52,7 @@ Public Class GSPlayerTests
             If f Is form OrElse Not f.Visible OrElse f.AcceptButton Is Nothing Then Continue For
             Dim message As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             seen.Add(If(message Is Nothing, f.GetType().Name, CStr(message.GetValue(f))))
-            f.AcceptButton.PerformClick()
+            CType(If(cancel, f.CancelButton, f.AcceptButton), IButtonControl).PerformClick()
         Next
     End Sub
 
@@ -207,6 +208,16 @@ Public Class GSPlayerTests
         form.Button1.PerformClick()
         Assert.Equal(exe, form.TextBox1.Text)
         Assert.Equal(exe, Setting("dir"))
+        Dim demo As String = Replay("a.dem", "de_dust2", "HLTV")
+        form.OpenFile1.FileName = demo
+        form.Button2.PerformClick()
+        cancel = True
+        form.Button1.PerformClick()
+        Assert.Equal(exe, form.TextBox1.Text)
+        Assert.Equal(exe, Setting("dir"))
+        form.OpenFile1.FileName = exe
+        form.Button2.PerformClick()
+        Assert.Equal(demo, form.TextBox2.Text)
     End Sub
 
     <Fact>
