@@ -42,7 +42,7 @@ Public Class GSPlayer
         MyRegistry.SetValue("", my & ",0")
 
         MyRegistry = Registry.ClassesRoot.OpenSubKey("gscsdemoplayer\shell\open\command", True)  '''注意:第二个参数必须为True!
-        MyRegistry.SetValue("", my & " %1")
+        MyRegistry.SetValue("", """" & my & """ ""%1""")
 
         Dim game As String
 
@@ -81,9 +81,10 @@ Public Class GSPlayer
         MyRegistry.Close()
 
         Dim demotemp As String
-        ' Default replay is tiao2.dem in the current directory. If it is absent, showinfo leaves
-        ' the labels empty.
+        ' Default replay is the file the program was opened with, else tiao2.dem in the current
+        ' directory. If it is absent, showinfo leaves the labels empty.
         demotemp = System.IO.Directory.GetCurrentDirectory & "\tiao2.dem"
+        If Environment.GetCommandLineArgs().Length > 1 Then demotemp = Environment.GetCommandLineArgs()(1)
 
         TextBox2.Text = demotemp
         fs = demotemp

@@ -13,6 +13,9 @@ Public Class GSPlayerTests
     Private cancel As Boolean
     Private form As GSPlayer
 
+    ''' <summary>Sets the command line that Mono reports to the program, in place of the test host's.</summary>
+    Private Declare Function mono_runtime_set_main_args Lib "__Internal" (ByVal argc As Integer, ByVal argv As String()) As Integer
+
     Shared Sub New()
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(work, "registry"))
     End Sub
@@ -22,6 +25,7 @@ Public Class GSPlayerTests
         Registry.ClassesRoot.DeleteSubKeyTree(".DEM", False)
         Directory.CreateDirectory(dir)
         Directory.SetCurrentDirectory(dir)
+        mono_runtime_set_main_args(1, {"gscsdemoplayer.exe"})
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -103,11 +107,17 @@ Public Class GSPlayerTests
         Open()
         Assert.Equal("gscsdemoplayer", Registry.ClassesRoot.OpenSubKey(".DEM").GetValue(""))
         Dim command As String = Registry.ClassesRoot.OpenSubKey("gscsdemoplayer\shell\open\command").GetValue("")
-        Assert.Equal(AppDomain.CurrentDomain.BaseDirectory & AppDomain.CurrentDomain.FriendlyName & " %1", command)
+        Assert.Equal("""" & AppDomain.CurrentDomain.BaseDirectory & AppDomain.CurrentDomain.FriendlyName & """ ""%1""", command)
         Assert.True(form.Radplay.Checked)
         Assert.Equal("/games/hl.exe", form.TextBox1.Text)
         Assert.Equal({"HLDEMO", "de_dust2", "cstrike", "HLTV", "47", "5"}, Fields())
         Assert.Empty(seen)
+        form.Dispose()
+        Dim opened As String = Replay("my replay.dem", "de_aztec", "HLTV")
+        mono_runtime_set_main_args(2, {"gscsdemoplayer.exe", opened})
+        Open()
+        Assert.Equal(opened, form.TextBox2.Text)
+        Assert.Equal("de_aztec", form.labmap.Text)
     End Sub
 
     <Fact>
