@@ -72,7 +72,7 @@ Public Class GSPlayer
             fg = MyRegistry.GetValue("dir").ToString
             TextBox1.Text = fg
         Catch ex As SystemException
-            MsgBox(ex.Message & vbCr & vbLf & "你还没有设置反恐目录,请设置先!", 64)
+            MsgBox(ex.Message & vbCrLf & "你还没有设置反恐目录,请设置先!", MsgBoxStyle.Information)
             MyRegistry = Registry.ClassesRoot.CreateSubKey("gscsdemoplayer\game")
             MyRegistry = Registry.ClassesRoot.OpenSubKey("gscsdemoplayer\game", True)
             MyRegistry.SetValue("dir", "")
@@ -312,14 +312,14 @@ Public Class GSPlayer
             j = gamedir & "cstrike\"
             gamedir = gamedir & "cstrike\gs_csdemo.dem"
             If Not Directory.Exists(j) Then
-                MsgBox("CS目录没有正确设置,请重新设置!", 64, "Error")
+                MsgBox("CS目录没有正确设置,请重新设置!", MsgBoxStyle.Information, "Error")
                 Button1_Click(sender, e)
                 Exit Sub
             ElseIf File.Exists(gamedir) Then
                 File.Delete(gamedir)
             End If
         Else
-            MsgBox("CS目录没有正确设置,请重新设置!", 64, "Error")
+            MsgBox("CS目录没有正确设置,请重新设置!", MsgBoxStyle.Information, "Error")
             Button1_Click(sender, e)
             Exit Sub
         End If
@@ -334,7 +334,7 @@ Public Class GSPlayer
                         ' the radio choice.
                         Shell("""" & fg & """ -console -game cstrike -debug -toconsole +viewdemo gs_csdemo.dem", AppWinStyle.NormalFocus)
                     Catch aa As SystemException
-                        MsgBox(aa.Message, 64, "Error")
+                        MsgBox(aa.Message, MsgBoxStyle.Information, "Error")
                         Button1_Click(sender, e)
                     End Try
                     btnplay.Enabled = True
@@ -342,17 +342,17 @@ Public Class GSPlayer
                     Try
                         Shell("""" & fg & """ -console -game cstrike -debug -toconsole +playdemo gs_csdemo.dem", AppWinStyle.NormalFocus)
                     Catch aa As SystemException
-                        MsgBox(aa.Message, 64, "Error")
+                        MsgBox(aa.Message, MsgBoxStyle.Information, "Error")
                         Button1_Click(sender, e)
                     End Try
                     btnplay.Enabled = True
                 End If
             Else
-                MsgBox("CS目录没有正确设置,请重新设置!", 64, "Error")
+                MsgBox("CS目录没有正确设置,请重新设置!", MsgBoxStyle.Information, "Error")
                 Button1_Click(sender, e)
             End If
         Else
-            MsgBox("DEMO文件不存在!", 64, "Error")
+            MsgBox("DEMO文件不存在!", MsgBoxStyle.Information, "Error")
             btnplay.Enabled = False
         End If
     End Sub
