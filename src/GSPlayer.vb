@@ -141,96 +141,91 @@ Public Class GSPlayer
     ''' </summary>
     Private Function showinfo()
         Dim aInt As Integer
-        Dim cs_version As String
-        Dim filess As FileStream
-        Dim demo_type As String
+        Dim demo_mod As String
+        Dim demofile As FileStream
         Dim demo_version As String
+        Dim demo_type As String
         Dim demo_map As String
         Dim HLTV As String
-        Dim net As String
-        Dim mod1 As String
-        Dim cont As Integer
-        Dim view As StreamReader
+        Dim hltv_tag As String
+        Dim demo_net As String
+        Dim pos As Integer
         If File.Exists(fs) Then
-            filess = New FileStream(fs, FileMode.Open, FileAccess.Read)
-            view = New StreamReader(filess)
-            cont = 0
+            demofile = New FileStream(fs, FileMode.Open, FileAccess.Read)
+            pos = 0
             Do
-                filess.Seek(cont, SeekOrigin.Begin)
-                aInt = filess.ReadByte
+                demofile.Seek(pos, SeekOrigin.Begin)
+                aInt = demofile.ReadByte
                 ' Chr maps each byte to one character, so the six bytes compare directly with
                 ' "HLDEMO".
-                If aInt >= 0 Then demo_version = demo_version & Chr(aInt)
-                cont = cont + 1
-            Loop Until cont > 5
+                If aInt >= 0 Then demo_type = demo_type & Chr(aInt)
+                pos = pos + 1
+            Loop Until pos > 5
             ' Only files starting with "HLDEMO" enable Play; anything else shows "NONE" and
             ' disables it.
-            If demo_version = "HLDEMO" Then
-                cont = 16
+            If demo_type = "HLDEMO" Then
+                pos = 16
                 Do
-                    filess.Seek(cont, SeekOrigin.Begin)
-                    aInt = filess.ReadByte
+                    demofile.Seek(pos, SeekOrigin.Begin)
+                    aInt = demofile.ReadByte
                     If aInt >= 0 Then demo_map = demo_map & Chr(aInt)
-                    cont = cont + 1
-                Loop Until cont > 40
-                cont = 276
+                    pos = pos + 1
+                Loop Until pos > 40
+                pos = 276
                 Do
-                    filess.Seek(cont, SeekOrigin.Begin)
-                    aInt = filess.ReadByte
-                    If aInt >= 0 Then cs_version = cs_version & Chr(aInt)
-                    cont = cont + 1
-                Loop Until cont > 282
-                cont = 1022
+                    demofile.Seek(pos, SeekOrigin.Begin)
+                    aInt = demofile.ReadByte
+                    If aInt >= 0 Then demo_mod = demo_mod & Chr(aInt)
+                    pos = pos + 1
+                Loop Until pos > 282
+                pos = 1022
                 Do
-                    filess.Seek(cont, SeekOrigin.Begin)
-                    aInt = filess.ReadByte
-                    If aInt >= 0 Then net = net & Chr(aInt)
-                    cont = cont + 1
-                Loop Until cont > 1025
-                cont = 1051
+                    demofile.Seek(pos, SeekOrigin.Begin)
+                    aInt = demofile.ReadByte
+                    If aInt >= 0 Then hltv_tag = hltv_tag & Chr(aInt)
+                    pos = pos + 1
+                Loop Until pos > 1025
+                pos = 1051
                 Do
-                    filess.Seek(cont, SeekOrigin.Begin)
-                    aInt = filess.ReadByte
-                    If aInt >= 0 Then mod1 = mod1 & Chr(aInt)
-                    cont = cont + 1
-                Loop Until cont > 1052
-                ' Closing the reader also closes filess, releasing the file before it can be
-                ' copied.
-                view.Close()
-                view = Nothing
-                filess = Nothing
+                    demofile.Seek(pos, SeekOrigin.Begin)
+                    aInt = demofile.ReadByte
+                    If aInt >= 0 Then demo_net = demo_net & Chr(aInt)
+                    pos = pos + 1
+                Loop Until pos > 1052
+                ' Closing demofile releases the file before it can be copied.
+                demofile.Close()
+                demofile = Nothing
                 btnplay.Enabled = True
                 ' For non-HLTV replays, the values read at 1051-1052 are replaced by fixed text.
-                If net <> "HLTV" Then
-                    mod1 = "46"
-                    demo_type = "5"
+                If hltv_tag <> "HLTV" Then
+                    demo_net = "46"
+                    demo_version = "5"
                     HLTV = "第一人称"
                 Else
-                    demo_type = "5"
+                    demo_version = "5"
                 End If
             Else
-                demo_version = "不可识别"
+                demo_type = "不可识别"
                 demo_map = "NONE"
                 HLTV = "NONE"
-                cs_version = "NONE"
-                mod1 = "NONE"
-                demo_type = "NONE"
-                view.Close()
-                view = Nothing
-                filess = Nothing
+                demo_mod = "NONE"
+                demo_net = "NONE"
+                demo_version = "NONE"
+                demofile.Close()
+                demofile = Nothing
                 btnplay.Enabled = False
             End If
-            Labversion.Text = demo_type
-            Labnet.Text = mod1
-            labhldemo.Text = demo_version
+            Labversion.Text = demo_version
+            Labnet.Text = demo_net
+            labhldemo.Text = demo_type
             ' The map name ends at its first NUL. Mono's labels keep NULs, so it is cut here and
             ' not only by reading labmap.Text back.
             demo_map = LTrim(RTrim(Split(demo_map, Chr(0))(0)))
             labmap.Text = demo_map
             demo_map = labmap.Text
-            Labmod.Text = cs_version
-            If net = "HLTV" Then
-                Labhltv.Text = net
+            Labmod.Text = demo_mod
+            If hltv_tag = "HLTV" Then
+                Labhltv.Text = hltv_tag
             Else
                 Labhltv.Text = HLTV
             End If
