@@ -8,7 +8,6 @@ Imports System.IO
 ''' for the chosen replay, and copies it into the game folder to launch it.
 ''' </summary>
 Public Class GSPlayer
-    Private ff As String
     Private fs As String
     Private fg As String
     Private gamedir As String
@@ -24,8 +23,8 @@ Public Class GSPlayer
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim MyRegistry As RegistryKey
-        Dim my As String
-        my = AppDomain.CurrentDomain.BaseDirectory() & AppDomain.CurrentDomain.FriendlyName()
+        Dim exepath As String
+        exepath = AppDomain.CurrentDomain.BaseDirectory() & AppDomain.CurrentDomain.FriendlyName()
         '文档类型关联
         MyRegistry = Registry.ClassesRoot.CreateSubKey(".DEM")
         MyRegistry = Registry.ClassesRoot.OpenSubKey(".DEM", True)
@@ -39,12 +38,12 @@ Public Class GSPlayer
 
         '完成图标信息的保存
         MyRegistry = Registry.ClassesRoot.OpenSubKey("gscsdemoplayer\DefaultIcon", True)  '''注意:第二个参数必须为True!
-        MyRegistry.SetValue("", my & ",0")
+        MyRegistry.SetValue("", exepath & ",0")
 
         MyRegistry = Registry.ClassesRoot.OpenSubKey("gscsdemoplayer\shell\open\command", True)  '''注意:第二个参数必须为True!
-        MyRegistry.SetValue("", """" & my & """ ""%1""")
+        MyRegistry.SetValue("", """" & exepath & """ ""%1""")
 
-        Dim game As String
+        Dim mode As String
 
         ' OpenSubKey returns Nothing when the key is missing, and GetValue returns Nothing when
         ' "mod" is missing. Either way the call below throws, and the catch creates the key with
@@ -52,15 +51,15 @@ Public Class GSPlayer
         MyRegistry = Registry.ClassesRoot.OpenSubKey("gscsdemoplayer\game")
 
         Try
-            game = MyRegistry.GetValue("mod").ToString
+            mode = MyRegistry.GetValue("mod").ToString
         Catch
             MyRegistry = Registry.ClassesRoot.CreateSubKey("gscsdemoplayer\game")
             MyRegistry = Registry.ClassesRoot.OpenSubKey("gscsdemoplayer\game", True)
             MyRegistry.SetValue("mod", "true")
-            game = "true"
+            mode = "true"
         End Try
 
-        If game = "true" Then
+        If mode = "true" Then
             Radview.Checked = True
         Else
             Radplay.Checked = True
@@ -87,7 +86,6 @@ Public Class GSPlayer
         If Environment.GetCommandLineArgs().Length > 1 Then demotemp = Environment.GetCommandLineArgs()(1)
 
         TextBox2.Text = demotemp
-        fs = demotemp
         fs = demotemp
         showinfo()
         btnplay.Focus()
@@ -139,7 +137,7 @@ Public Class GSPlayer
     ''' 1022-1025 compared with "HLTV", 1051-1052 into Labnet. Bytes past the end of a shorter file
     ''' are left out. If fs does not exist, nothing on the form changes.
     ''' </summary>
-    Private Function showinfo()
+    Private Sub showinfo()
         Dim aInt As Integer
         Dim demo_mod As String
         Dim demofile As FileStream
@@ -218,11 +216,9 @@ Public Class GSPlayer
             Labversion.Text = demo_version
             Labnet.Text = demo_net
             labhldemo.Text = demo_type
-            ' The map name ends at its first NUL. Mono's labels keep NULs, so it is cut here and
-            ' not only by reading labmap.Text back.
-            demo_map = LTrim(RTrim(Split(demo_map, Chr(0))(0)))
+            ' The map name ends at its first NUL.
+            demo_map = Trim(Split(demo_map, Chr(0))(0))
             labmap.Text = demo_map
-            demo_map = labmap.Text
             Labmod.Text = demo_mod
             If hltv_tag = "HLTV" Then
                 Labhltv.Text = hltv_tag
@@ -288,25 +284,25 @@ Public Class GSPlayer
             End Select
         End If
         btnplay.Focus()
-    End Function
+    End Sub
 
     ''' <summary>
-    ''' Example: fg "C:\Games\HL\hl.exe" gives gamedir "C:\Games\HL\" and j "C:\Games\HL\cstrike\".
-    ''' The replay then goes to "C:\Games\HL\cstrike\gs_csdemo.dem", the fixed name the launch
-    ''' command refers to. fg is cut at the system's separator, so under Mono "/games/hl.exe" gives
-    ''' "/games/", and the "cstrike\" parts resolve under MONO_IOMAP=all.
+    ''' Example: fg "C:\Games\HL\hl.exe" gives gamedir "C:\Games\HL\" and cstrikedir
+    ''' "C:\Games\HL\cstrike\". The replay then goes to "C:\Games\HL\cstrike\gs_csdemo.dem", the
+    ''' fixed name the launch command refers to. fg is cut at the system's separator, so under Mono
+    ''' "/games/hl.exe" gives "/games/", and the "cstrike\" parts resolve under MONO_IOMAP=all.
     ''' </summary>
     Private Sub btnplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnplay.Click
         ' The path is read from TextBox2, so a typed or dropped path is used, not only one picked
         ' by Button2.
         fs = TextBox2.Text
         If File.Exists(fg) Then
-            Dim i As Integer, j As String
+            Dim i As Integer, cstrikedir As String
             i = InStrRev(fg, Path.DirectorySeparatorChar)
             gamedir = Mid(fg, 1, i)
-            j = gamedir & "cstrike\"
+            cstrikedir = gamedir & "cstrike\"
             gamedir = gamedir & "cstrike\gs_csdemo.dem"
-            If Not Directory.Exists(j) Then
+            If Not Directory.Exists(cstrikedir) Then
                 MsgBox("CS目录没有正确设置,请重新设置!", MsgBoxStyle.Information, "Error")
                 Button1_Click(sender, e)
                 Exit Sub
@@ -328,16 +324,16 @@ Public Class GSPlayer
                         ' fg is quoted so paths with spaces work. +viewdemo or +playdemo follows
                         ' the radio choice.
                         Shell("""" & fg & """ -console -game cstrike -debug -toconsole +viewdemo gs_csdemo.dem", AppWinStyle.NormalFocus)
-                    Catch aa As SystemException
-                        MsgBox(aa.Message, MsgBoxStyle.Information, "Error")
+                    Catch ex As SystemException
+                        MsgBox(ex.Message, MsgBoxStyle.Information, "Error")
                         Button1_Click(sender, e)
                     End Try
                     btnplay.Enabled = True
                 Else
                     Try
                         Shell("""" & fg & """ -console -game cstrike -debug -toconsole +playdemo gs_csdemo.dem", AppWinStyle.NormalFocus)
-                    Catch aa As SystemException
-                        MsgBox(aa.Message, MsgBoxStyle.Information, "Error")
+                    Catch ex As SystemException
+                        MsgBox(ex.Message, MsgBoxStyle.Information, "Error")
                         Button1_Click(sender, e)
                     End Try
                     btnplay.Enabled = True
